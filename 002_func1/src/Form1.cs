@@ -16,6 +16,7 @@ namespace func1
             Load += new EventHandler(Form1_Load);
 			InitializeComponent();
 		}
+		private System.ComponentModel.IContainer components = null;
 		protected override void Dispose(bool disposing)
 		{
 			if (disposing)

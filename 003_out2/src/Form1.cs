@@ -15,6 +15,10 @@ namespace out2
             Application.Run(new Form1());
         }
 
+        private TextBox _TextBox1;
+        private Button _Button1;
+        private System.ComponentModel.IContainer components = null;
+
         internal virtual TextBox TextBox1
         {
             [MethodImpl(MethodImplOptions.Synchronized)]
