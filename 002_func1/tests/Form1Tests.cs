@@ -9,7 +9,7 @@ namespace func1.Tests
         // Form1 with its painting raised onto a bitmap instead of the screen.
         private class PaintedForm1 : Form1
         {
-            public Bitmap Paint()
+            public Bitmap PaintOnBitmap()
             {
                 var bitmap = new Bitmap(300, 300);
                 using (var graphics = Graphics.FromImage(bitmap))
@@ -27,7 +27,7 @@ namespace func1.Tests
             using (var form = new PaintedForm1())
             {
                 form.Show();
-                var bitmap = form.Paint();
+                var bitmap = form.PaintOnBitmap();
                 Assert.Equal(Color.Black.ToArgb(), bitmap.GetPixel(150, 150).ToArgb());
                 Assert.Equal(Color.Black.ToArgb(), bitmap.GetPixel(270, 150).ToArgb());
                 Assert.Equal(Color.Black.ToArgb(), bitmap.GetPixel(150, 30).ToArgb());
