@@ -8,7 +8,7 @@ namespace func1
 	{
 		public static void Main()
 		{
-			Application.Run(new func1.Form1());
+			Application.Run(new Form1());
 		}
 		public Form1()
 		{
@@ -39,11 +39,9 @@ namespace func1
         {
             // Inclusive bound gives 13 passes; i=360 rounds to the same centre as i=0.
             for (int i = 0; i <= 360; i += 30) {
-                System.Int32 cx;
-                System.Int32 cy;
-                cx = checked((int)System.Math.Round(150 + 60 * System.Math.Cos(i * 3.14159 / 180)));
+                int cx = (int)Math.Round(150 + 60 * Math.Cos(i * 3.14159 / 180));
                 // Subtracted because screen y grows downward: i=90 gives cy=90.
-                cy = checked((int)System.Math.Round(150 - 60 * System.Math.Sin(i * 3.14159 / 180)));
+                int cy = (int)Math.Round(150 - 60 * Math.Sin(i * 3.14159 / 180));
                 // Top-left is centre minus radius 60; ring radius is also 60, so every circle
                 // passes through (150,150).
                 e.Graphics.DrawEllipse(Pens.Black, cx - 60, cy - 60, 120, 120);
