@@ -1,5 +1,4 @@
 using System;
-using System.Runtime.CompilerServices;
 using System.Windows.Forms;
 using Microsoft.VisualBasic;
 
@@ -21,7 +20,6 @@ namespace out2
 
         internal virtual TextBox TextBox1
         {
-            [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
                 _TextBox1 = value;
@@ -40,7 +38,6 @@ namespace out2
                 return _Button1;
             }
 
-            [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
                 // Detaching from the old button before storing the new one keeps Button1_Click
