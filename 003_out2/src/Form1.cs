@@ -66,7 +66,7 @@ namespace out2
             base.Dispose(disposing);
         }
 
-        // 'メモ : 以下のプロシージャは Windows フォーム デザイナで必要です。
+        // メモ : 以下のプロシージャは Windows フォーム デザイナで必要です。
         // Windows フォーム デザイナを使って変更できます。
         // コード エディタは使用しないでください。
         private void InitializeComponent()
