@@ -48,12 +48,12 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim DialogResult As MsgBoxResult
+        Dim answer As MsgBoxResult
         Dim i As Integer = 0
         Do
 
-            DialogResult = MsgBox(t(i).Node, MsgBoxStyle.YesNo, "質問")
-            If DialogResult = MsgBoxResult.Yes Then
+            answer = MsgBox(t(i).Node, MsgBoxStyle.YesNo, "質問")
+            If answer = MsgBoxResult.Yes Then
                 ' Yes follows L and No follows R; both are indices into t.
                 i = t(i).L
             Else
